@@ -11,17 +11,17 @@ Public Class FormDialog
     ''' <summary>
     ''' All default files and dialog.exe are read from the source folder under the startup path.
     ''' </summary>
-    Dim sourceDir As String = Application.StartupPath & "\source"
+    Dim sourceDir As String = Application.StartupPath & "/source"
     Dim buildDir As String = Application.StartupPath & "\build"
     Dim sure As MsgBoxResult
-    Dim dlgIcon As String = sourceDir & "\new-dialog.ico"
+    Dim dlgIcon As String = sourceDir & "/new-dialog.ico"
     Dim dlgTitle As String = "New Dialog"
-    Dim dlgImage As String = sourceDir & "\new-dialog.png"
+    Dim dlgImage As String = sourceDir & "/new-dialog.png"
     Dim dlgWidth As Integer = 640
     Dim dlgHeight As Integer = 480
     Dim btn1Show As Boolean = True
     Dim btn1Name As String = "btn1"
-    Dim btn1Image As String = sourceDir & "\btn1.png"
+    Dim btn1Image As String = sourceDir & "/btn1.png"
     Dim btn1Left As Integer = 12
     Dim btn1Top As Integer = 375
     Dim btn1width As Integer = 100
@@ -30,7 +30,7 @@ Public Class FormDialog
     Dim btn1Parameter As String = "https://www.google.com"
     Dim btn2Show As Boolean = True
     Dim btn2Name As String = "btn2"
-    Dim btn2Image As String = sourceDir & "\btn2.png"
+    Dim btn2Image As String = sourceDir & "/btn2.png"
     Dim btn2Left As Integer = 406
     Dim btn2Top As Integer = 375
     Dim btn2width As Integer = 100
@@ -39,7 +39,7 @@ Public Class FormDialog
     Dim btn2Parameter As String = "help.pdf"
     Dim btn3Show As Boolean = True
     Dim btn3Name As String = "btn3"
-    Dim btn3Image As String = sourceDir & "\btn3.png"
+    Dim btn3Image As String = sourceDir & "/btn3.png"
     Dim btn3Left As Integer = 512
     Dim btn3Top As Integer = 375
     Dim btn3width As Integer = 100
