@@ -35,7 +35,7 @@ Public Module Host
         start.EnvironmentVariables("HOME") = home
         Using child = Process.Start(start)
             Dim output = child.StandardOutput.ReadToEndAsync()
-            If Not child.WaitForExit(120000) Then child.Kill()
+            If Not child.WaitForExit(60000) Then child.Kill()
             Assert.True(child.HasExited AndAlso child.ExitCode = 0, output.Result)
         End Using
         Return True
@@ -82,6 +82,11 @@ Public Module Host
                 f.Controls.OfType(Of Button)().First().PerformClick()
             End If
         Next
+    End Sub
+
+    ''' <summary>Raises LostFocus, which a menu's text box raises when the person leaves it.</summary>
+    Sub LoseFocus(box As ToolStripItem)
+        GetType(ToolStripControlHost).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
     End Sub
 
     ''' <summary>Lets the message loop run until the condition holds.</summary>

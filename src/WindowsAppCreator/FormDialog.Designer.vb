@@ -462,7 +462,7 @@ Partial Class FormDialog
         Me.mnuBtn3FunctionFunction.AutoCompleteCustomSource.AddRange(New String() {"Close dialog", "Open document", "Run program"})
         Me.mnuBtn3FunctionFunction.BackColor = System.Drawing.Color.White
         Me.mnuBtn3FunctionFunction.ForeColor = System.Drawing.Color.Black
-        Me.mnuBtn3FunctionFunction.Items.AddRange(New Object() {"Close dialog", "Open website", "Run program"})
+        Me.mnuBtn3FunctionFunction.Items.AddRange(New Object() {"Close dialog", "Open document", "Run program"})
         Me.mnuBtn3FunctionFunction.Name = "mnuBtn3FunctionFunction"
         Me.mnuBtn3FunctionFunction.Size = New System.Drawing.Size(121, 23)
         Me.mnuBtn3FunctionFunction.ToolTipText = "Button function"
