@@ -74,6 +74,7 @@ Public Module Host
     Private Sub AnswerModal(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(m) m.Modal AndAlso m.Visible AndAlso Not answered.Contains(m)).ToList()
             answered.Add(f)
+            AddHandler f.VisibleChanged, Sub() answered.Remove(f) ' a file chooser shows the same form again
             Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Shown.Add(f.Text & ": " & text?.GetValue(f))
             If Answers.Count > 0 Then
