@@ -147,8 +147,4 @@ Public Class EditTests
                       Assert.All(Shown, Sub(s) Assert.StartsWith("Verify Exit: You have not built this dialog.", s))
                   End Sub)
     End Sub
-
-    Private Shared Sub Raise(target As Object, handler As String, e As EventArgs)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
-    End Sub
 End Class

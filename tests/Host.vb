@@ -87,7 +87,12 @@ Public Module Host
 
     ''' <summary>Raises LostFocus, which a menu's text box raises when the person leaves it.</summary>
     Sub LoseFocus(box As ToolStripItem)
-        GetType(ToolStripControlHost).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+        Raise(box, "OnLostFocus", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>Calls a protected On... method, as the framework does when the event happens.</summary>
+    Sub Raise(target As Object, handler As String, e As EventArgs)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
     End Sub
 
     ''' <summary>Lets the message loop run until the condition holds.</summary>
