@@ -55,16 +55,17 @@ Public Module Host
         Dim started As EventHandler = Nothing
         started = Sub()
                       RemoveHandler Application.Idle, started
-                      Dim answer As New Timer With {.Interval = 50, .Enabled = True}
-                      AddHandler answer.Tick, AddressOf AnswerModal
-                      Try
-                          body(Application.OpenForms(0))
-                      Catch ex As Exception
-                          failure = ex
-                      End Try
-                      For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
-                          f.Close()
-                      Next
+                      Using answer As New Timer With {.Interval = 50, .Enabled = True}
+                          AddHandler answer.Tick, AddressOf AnswerModal
+                          Try
+                              body(Application.OpenForms(0))
+                          Catch ex As Exception
+                              failure = ex
+                          End Try
+                          For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+                              f.Close()
+                          Next
+                      End Using
                   End Sub
         AddHandler Application.Idle, started
         program.Assembly.EntryPoint.Invoke(Nothing, {New String() {}})
