@@ -26,7 +26,9 @@ Public Class EditTests
     <Fact>
     Public Sub DialogPropertiesSetIconImageAndTitle()
         If Spawned() Then Return
-        Dim dir = Environment.CurrentDirectory & "/"
+        ' Not in the working folder, where the chooser opens: Mono's chooser deadlocks when Open is
+        ' clicked while it still makes thumbnails of the images it lists.
+        Dim dir = Directory.CreateDirectory("chosen").FullName & "/"
         File.Copy(Application.StartupPath & "/source/new-dialog.ico", dir & "other.ico")
         Using image As New Bitmap(3, 2)
             image.Save(dir & "other.png", Imaging.ImageFormat.Png)
