@@ -54,25 +54,32 @@ Public Class PreviewBuildTests
         Directory.CreateDirectory(desktop)
         File.WriteAllText(desktop & "/old.txt", "")
         Dim build = Application.StartupPath & "/build/"
+        Dim names = Function(dir As String) Directory.GetFiles(dir).Select(AddressOf Path.GetFileName).OrderBy(Function(f) f, StringComparer.Ordinal)
         RunEditor(Sub(editor)
                       Answers.Enqueue(Sub(m) m.DialogResult = DialogResult.Cancel)
                       editor.btnBuild.PerformClick()
                       Assert.False(File.Exists(build & "dialog.ini"))
                       editor.btnBtn2.Checked = False ' what CheckOnClick does on Windows; Mono skips it on an item with a submenu
                       editor.btnBtn2.PerformClick()
+                      Answers.Enqueue(Sub(m) m.DialogResult = DialogResult.OK)
+                      Answers.Enqueue(Sub(m) m.DialogResult = DialogResult.No)
+                      editor.mnuFileBuild.PerformClick()
+                      Assert.Equal({"old.txt"}, names(desktop))
                       editor.mnuFileBuild.PerformClick()
                       Dim expected = Ini("", "https://www.google.com")
                       expected(14) = "False"
                       Assert.Equal(expected, File.ReadAllLines(build & "dialog.ini"))
-                      Dim files = {"New Dialog.exe", "btn1.png", "btn3.png", "dialog.ini", "new-dialog.ico", "new-dialog.png"}
-                      Assert.Equal(files, Directory.GetFiles(build).Select(AddressOf Path.GetFileName).OrderBy(Function(f) f, StringComparer.Ordinal))
-                      Assert.Equal(files, Directory.GetFiles(desktop).Select(AddressOf Path.GetFileName).OrderBy(Function(f) f, StringComparer.Ordinal))
+                      Dim files = {"New Dialog.exe", "btn1.png", "btn2.png", "btn3.png", "dialog.ini", "new-dialog.ico", "new-dialog.png"}
+                      Assert.Equal(files, names(build))
+                      Assert.Equal(files, names(desktop))
                       Assert.Equal(File.ReadAllBytes(Application.StartupPath & "/source/dialog.exe"), File.ReadAllBytes(desktop & "/New Dialog.exe"))
-                      Assert.Equal({"Verify Creation", "Verify Creation", "Directory Exists", "App"}, Shown.Select(Function(s) s.Split(":"c)(0)))
+                      Assert.Equal({"Verify Creation", "Verify Creation", "Directory Exists", "Verify Creation", "Directory Exists", "App"}, Shown.Select(Function(s) s.Split(":"c)(0)))
                       Assert.StartsWith("App: Your Dialog was built successfully!", Shown.Last())
                       editor.Close()
-                      Assert.Equal(4, Shown.Count)
+                      Assert.Equal(6, Shown.Count)
                   End Sub)
+        Directory.SetCurrentDirectory(desktop)
+        RunDialog(Sub(dialog) Assert.False(dialog.btn2.Visible))
     End Sub
 
     <Fact>

@@ -388,6 +388,12 @@ Public Class FormDialog
         ' warning.
         buildFlag = True
 
+        ' Empty the build folder as Load does, so it holds only this build's files.
+        Dim f As String
+        For Each f In IO.Directory.GetFiles(buildDir, "*.*", IO.SearchOption.TopDirectoryOnly)
+            IO.File.Delete(f)
+        Next
+
         ' Create .ini file
         FileOpen(10, buildDir & "\dialog.ini", OpenMode.Output)
         ' Build writes only file names, because the files are copied next to dialog.ini. The line
@@ -428,30 +434,24 @@ Public Class FormDialog
 
         ' Copy required files to the build dir
         FileIO.FileSystem.CopyFile(sourceDir & "\dialog.exe", buildDir & "\" & dlgTitle & ".exe")
-        ' CopyFile without overwrite throws if the target exists. Two chosen files with the same
-        ' name collide here, and files from a build earlier in this session remain, because Load
-        ' alone empties the build folder.
+        ' CopyFile without overwrite throws if the target exists, so two chosen files with the same
+        ' name collide here.
         FileIO.FileSystem.CopyFile(dlgIcon, buildDir & "\" & IO.Path.GetFileName(dlgIcon))
         FileIO.FileSystem.CopyFile(dlgImage, buildDir & "\" & IO.Path.GetFileName(dlgImage))
-        ' Hidden buttons' images are not copied, but their names are still written to dialog.ini.
-        If btn1Show Then
-            FileIO.FileSystem.CopyFile(btn1Image, buildDir & "\" & IO.Path.GetFileName(btn1Image))
-        End If
-        If btn2Show Then
-            FileIO.FileSystem.CopyFile(btn2Image, buildDir & "\" & IO.Path.GetFileName(btn2Image))
-        End If
-        If btn3Show Then
-            FileIO.FileSystem.CopyFile(btn3Image, buildDir & "\" & IO.Path.GetFileName(btn3Image))
-        End If
+        ' Every button's image is copied, because the dialog program loads hidden buttons' images too.
+        FileIO.FileSystem.CopyFile(btn1Image, buildDir & "\" & IO.Path.GetFileName(btn1Image))
+        FileIO.FileSystem.CopyFile(btn2Image, buildDir & "\" & IO.Path.GetFileName(btn2Image))
+        FileIO.FileSystem.CopyFile(btn3Image, buildDir & "\" & IO.Path.GetFileName(btn3Image))
 
         ' Copy the build dir to the desktop 
         If FileIO.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.Desktop & "\" & dlgTitle) Then
-            ' Answering No keeps the old folder, and the CopyDirectory below then meets existing
-            ' files.
+            ' Answering No keeps the old folder and stops the build.
             sure = MsgBox("A directory named " & dlgTitle & " already exists. Do you want to overwrite it?", MsgBoxStyle.YesNo, "Directory Exists")
             Try
                 If sure = MsgBoxResult.Yes Then
                     FileIO.FileSystem.DeleteDirectory(My.Computer.FileSystem.SpecialDirectories.Desktop & "\" & dlgTitle, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                Else
+                    Exit Sub
                 End If
             Catch
                 MsgBox("Sorry, there was a problem overwriting the directory. Please delete the directory manually and try again.")
