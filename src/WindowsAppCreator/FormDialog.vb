@@ -82,12 +82,7 @@ Public Class FormDialog
         'Double buffer the form to reduce flicker
         Me.DoubleBuffered = True
 
-        Dim f As String
-        ' Load needs the build folder to exist. Only its top-level files are removed; subfolders
-        ' stay.
-        For Each f In IO.Directory.GetFiles(buildDir, "*.*", IO.SearchOption.TopDirectoryOnly)
-            IO.File.Delete(f)
-        Next
+        EmptyBuildDir()
 
         ' Image.FromFile and Icon keep reading from the source files, so the defaults in the
         ' source folder must exist at startup.
@@ -108,6 +103,15 @@ Public Class FormDialog
         btn3.Image = Drawing.Image.FromFile(btn3Image)
 
         lblStatus.Text = "Name: Dialog   |   Title: " & dlgTitle & "   |   Size: " & dlgWidth & " x " & dlgHeight & "   |   Image: " & System.IO.Path.GetFileName(dlgImage)
+    End Sub
+
+    Private Sub EmptyBuildDir()
+        Dim f As String
+        ' Load and Build need the build folder to exist. Only its top-level files are removed;
+        ' subfolders stay.
+        For Each f In IO.Directory.GetFiles(buildDir, "*.*", IO.SearchOption.TopDirectoryOnly)
+            IO.File.Delete(f)
+        Next
     End Sub
 
     Private Sub Me_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
@@ -389,10 +393,7 @@ Public Class FormDialog
         buildFlag = True
 
         ' Empty the build folder as Load does, so it holds only this build's files.
-        Dim f As String
-        For Each f In IO.Directory.GetFiles(buildDir, "*.*", IO.SearchOption.TopDirectoryOnly)
-            IO.File.Delete(f)
-        Next
+        EmptyBuildDir()
 
         ' Create .ini file
         FileOpen(10, buildDir & "\dialog.ini", OpenMode.Output)
