@@ -44,6 +44,14 @@ Public Class PreviewBuildTests
                       editor.btnBtn1.PerformClick()
                       editor.bntPreview.PerformClick()
                       Assert.True(File.Exists("dialog.ini"))
+                      Application.OpenForms.OfType(Of WindowsAppCreator.FormPreview)().Single().Close()
+                      Dim desktop = Environment.GetEnvironmentVariable("HOME") & "/Desktop/"
+                      File.WriteAllText(desktop & "keep.txt", "")
+                      editor.txtDialogTitleText.Text = ""
+                      LoseFocus(editor.txtDialogTitleText)
+                      editor.btnBuild.PerformClick()
+                      Assert.StartsWith("Configuration Error!: The dialog title names its folder", Shown.Last())
+                      Assert.Equal({desktop & "keep.txt"}, Directory.GetFiles(desktop))
                   End Sub)
     End Sub
 

@@ -383,6 +383,12 @@ Public Class FormDialog
                 End If
             End If
         End If
+        ' The title names the desktop folder that Yes below deletes, so it must be a folder name:
+        ' not empty, not only dots or spaces (Windows drops those) and not a path.
+        If dlgTitle.Trim(" "c, "."c) = "" Or dlgTitle.IndexOfAny({"\"c, "/"c}) >= 0 Then
+            MsgBox("The dialog title names its folder on your desktop, so it can't be empty or only dots, or hold \ or /.", MsgBoxStyle.OkOnly, "Configuration Error!")
+            Exit Sub
+        End If
 
         sure = MsgBox("New Dialog is ready to create " & dlgTitle & " on your desktop." & vbNewLine & "Select Ok to continue, or Cancel to go back and make changes.", MsgBoxStyle.OkCancel, "Verify Creation")
         If sure = MsgBoxResult.Cancel Then
