@@ -48,6 +48,14 @@ Public Class EditTests
                       Assert.Equal("Other", editor.Text)
                       editor.bntPreview.PerformClick()
                       Assert.Equal({dir & "other.ico", "Other", dir & "other.png"}, File.ReadAllLines("dialog.ini").Take(3))
+                      Application.OpenForms.OfType(Of WindowsAppCreator.FormPreview)().Single().Close()
+                      File.Move(dir & "other.png", dir & "moved.png")
+                      editor.bntPreview.PerformClick()
+                      Assert.StartsWith("Preview Error!: Sorry, the preview could not be shown.", Shown.Last())
+                      Assert.True(editor.Enabled)
+                      File.Move(dir & "moved.png", dir & "other.png")
+                      editor.bntPreview.PerformClick()
+                      Assert.Equal("Other", Application.OpenForms.OfType(Of WindowsAppCreator.FormPreview)().Single(Function(p) p.Visible).Text)
                   End Sub)
     End Sub
 
