@@ -148,6 +148,9 @@ Public Class EditTests
     Public Sub ExitAsksBeforeABuild()
         If Spawned() Then Return
         RunEditor(Sub(editor)
+                      ' On Windows a key typed in a menu's text box reaches the form's shortcuts; Ctrl+X must cut there.
+                      Dim keys = GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                      Assert.False(keys.Invoke(editor, {Message.Create(editor.Handle, &H100, IntPtr.Zero, IntPtr.Zero), Windows.Forms.Keys.Control Or Windows.Forms.Keys.X}))
                       Answers.Enqueue(Sub(m) m.DialogResult = DialogResult.No)
                       editor.mnuFileExit.PerformClick()
                       Assert.True(editor.Visible)

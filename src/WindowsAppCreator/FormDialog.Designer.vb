@@ -144,7 +144,7 @@ Partial Class FormDialog
         Me.mnuFileExit.BackColor = System.Drawing.Color.White
         Me.mnuFileExit.ForeColor = System.Drawing.Color.Black
         Me.mnuFileExit.Name = "mnuFileExit"
-        Me.mnuFileExit.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys)
+        Me.mnuFileExit.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.F4), System.Windows.Forms.Keys)
         Me.mnuFileExit.Size = New System.Drawing.Size(134, 22)
         Me.mnuFileExit.Text = "Exit"
         '
