@@ -15,49 +15,52 @@ Public Class FormDialog
         ' icon, title, background, width, height, then nine lines per button. That makes 32 lines;
         ' adding or dropping one shifts every later value.
         FileOpen(10, "dialog.ini", OpenMode.Input)
-        Me.Icon = New System.Drawing.Icon(LineInput(10))
-        Me.Text = LineInput(10)
-        Me.BackgroundImage = Image.FromFile(LineInput(10))
-        ' LineInput returns a string, so this relies on implicit conversion. Non-numeric text
-        ' throws. Width and Height here include the border.
-        Me.Width = LineInput(10)
-        Me.Height = LineInput(10)
-        ' Expects text convertible to Boolean, such as "True" or "False".
-        btn1.Visible = LineInput(10)
-        btn1.Name = LineInput(10)
-        btn1.Text = Nothing
-        btn1.Image = Image.FromFile(LineInput(10))
-        btn1.Left = LineInput(10)
-        btn1.Top = LineInput(10)
-        btn1.Width = LineInput(10)
-        btn1.Height = LineInput(10)
-        btn1function = LineInput(10)
-        btn1Parameter = LineInput(10)
+        Try
+            Me.Icon = New System.Drawing.Icon(LineInput(10))
+            Me.Text = LineInput(10)
+            Me.BackgroundImage = Image.FromFile(LineInput(10))
+            ' LineInput returns a string, so this relies on implicit conversion. Non-numeric text
+            ' throws. Width and Height here include the border.
+            Me.Width = LineInput(10)
+            Me.Height = LineInput(10)
+            ' Expects text convertible to Boolean, such as "True" or "False".
+            btn1.Visible = LineInput(10)
+            btn1.Name = LineInput(10)
+            btn1.Text = Nothing
+            btn1.Image = Image.FromFile(LineInput(10))
+            btn1.Left = LineInput(10)
+            btn1.Top = LineInput(10)
+            btn1.Width = LineInput(10)
+            btn1.Height = LineInput(10)
+            btn1function = LineInput(10)
+            btn1Parameter = LineInput(10)
 
-        btn2.Visible = LineInput(10)
-        btn2.Name = LineInput(10)
-        btn2.Text = Nothing
-        btn2.Image = Image.FromFile(LineInput(10))
-        btn2.Left = LineInput(10)
-        btn2.Top = LineInput(10)
-        btn2.Width = LineInput(10)
-        btn2.Height = LineInput(10)
-        btn2function = LineInput(10)
-        btn2Parameter = LineInput(10)
+            btn2.Visible = LineInput(10)
+            btn2.Name = LineInput(10)
+            btn2.Text = Nothing
+            btn2.Image = Image.FromFile(LineInput(10))
+            btn2.Left = LineInput(10)
+            btn2.Top = LineInput(10)
+            btn2.Width = LineInput(10)
+            btn2.Height = LineInput(10)
+            btn2function = LineInput(10)
+            btn2Parameter = LineInput(10)
 
 
-        btn3.Visible = LineInput(10)
-        btn3.Name = LineInput(10)
-        btn3.Text = Nothing
-        btn3.Image = Image.FromFile(LineInput(10))
-        btn3.Left = LineInput(10)
-        btn3.Top = LineInput(10)
-        btn3.Width = LineInput(10)
-        btn3.Height = LineInput(10)
-        btn3function = LineInput(10)
-        btn3Parameter = LineInput(10)
+            btn3.Visible = LineInput(10)
+            btn3.Name = LineInput(10)
+            btn3.Text = Nothing
+            btn3.Image = Image.FromFile(LineInput(10))
+            btn3.Left = LineInput(10)
+            btn3.Top = LineInput(10)
+            btn3.Width = LineInput(10)
+            btn3.Height = LineInput(10)
+            btn3function = LineInput(10)
+            btn3Parameter = LineInput(10)
 
-        FileClose(10)
+        Finally
+            FileClose(10)
+        End Try
 
 
     End Sub
