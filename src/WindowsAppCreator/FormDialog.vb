@@ -162,7 +162,11 @@ Public Class FormDialog
 
         If OpenFileDialog.ShowDialog = DialogResult.OK Then
             dlgImage = OpenFileDialog.FileName
+            ' Image.FromFile keeps its file open until the image is disposed, so the old image is
+            ' disposed once the new one is in place.
+            Dim oldImage As Drawing.Image = Me.BackgroundImage
             Me.BackgroundImage = Drawing.Image.FromFile(dlgImage)
+            oldImage.Dispose()
         End If
     End Sub
 
@@ -639,7 +643,9 @@ Public Class FormDialog
 
         If OpenFileDialog.ShowDialog = DialogResult.OK Then
             btn1Image = OpenFileDialog.FileName
+            Dim oldImage As Drawing.Image = btn1.Image
             btn1.Image = Drawing.Image.FromFile(btn1Image)
+            oldImage.Dispose()
         End If
     End Sub
 
@@ -652,7 +658,9 @@ Public Class FormDialog
 
         If OpenFileDialog.ShowDialog = DialogResult.OK Then
             btn2Image = OpenFileDialog.FileName
+            Dim oldImage As Drawing.Image = btn2.Image
             btn2.Image = Drawing.Image.FromFile(btn2Image)
+            oldImage.Dispose()
         End If
     End Sub
 
@@ -665,7 +673,9 @@ Public Class FormDialog
 
         If OpenFileDialog.ShowDialog = DialogResult.OK Then
             btn3Image = OpenFileDialog.FileName
+            Dim oldImage As Drawing.Image = btn3.Image
             btn3.Image = Drawing.Image.FromFile(btn3Image)
+            oldImage.Dispose()
         End If
     End Sub
 End Class

@@ -9,6 +9,12 @@ Public Class FormPreview
     Private Sub FormPreview_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         FormDialog.Enabled = True
         FormDialog.Focus()
+        ' Image.FromFile keeps each file open until its image is disposed. After a failed Load some
+        ' images are not set.
+        Me.BackgroundImage?.Dispose()
+        btn1.Image?.Dispose()
+        btn2.Image?.Dispose()
+        btn3.Image?.Dispose()
     End Sub
 
     Private Sub FormPreview_Load(sender As Object, e As EventArgs) Handles MyBase.Load
