@@ -523,7 +523,7 @@ Public Class FormDialog
         Loop
         If MouseButtons = Windows.Forms.MouseButtons.Right Then
             Select Case sender.tag
-                Case "Button"
+                Case "btn"
                     mnuButton.Show(MousePosition.X, MousePosition.Y)
                 Case "Label"
                     Exit Select
