@@ -53,9 +53,14 @@ Public Class EditTests
                       editor.bntPreview.PerformClick()
                       Assert.StartsWith("Preview Error!: Sorry, the preview could not be shown.", Shown.Last())
                       Assert.True(editor.Enabled)
+                      editor.btnBuild.PerformClick()
+                      Assert.StartsWith("Build Error!: Sorry, the dialog could not be built.", Shown.Last())
                       File.Move(dir & "moved.png", dir & "other.png")
                       editor.bntPreview.PerformClick()
                       Assert.Equal("Other", Application.OpenForms.OfType(Of WindowsAppCreator.FormPreview)().Single(Function(p) p.Visible).Text)
+                      Application.OpenForms.OfType(Of WindowsAppCreator.FormPreview)().Single(Function(p) p.Visible).Close()
+                      editor.Close()
+                      Assert.StartsWith("Verify Exit: You have not built this dialog.", Shown.Last())
                   End Sub)
     End Sub
 

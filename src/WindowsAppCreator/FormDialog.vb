@@ -398,8 +398,7 @@ Public Class FormDialog
         If sure = MsgBoxResult.Cancel Then
             Exit Sub
         End If
-        ' The flag is set before any file work, so a copy that fails later still skips the exit
-        ' warning.
+        ' The flag is set before any file work; a copy that fails clears it again.
         buildFlag = True
 
         ' Empty the build folder as Load does, so it holds only this build's files.
@@ -444,15 +443,22 @@ Public Class FormDialog
         FileClose(10)
 
         ' Copy required files to the build dir
-        FileIO.FileSystem.CopyFile(sourceDir & "\dialog.exe", buildDir & "\" & dlgTitle & ".exe")
-        ' CopyFile without overwrite throws if the target exists, so two chosen files with the same
-        ' name collide here.
-        FileIO.FileSystem.CopyFile(dlgIcon, buildDir & "\" & IO.Path.GetFileName(dlgIcon))
-        FileIO.FileSystem.CopyFile(dlgImage, buildDir & "\" & IO.Path.GetFileName(dlgImage))
-        ' Every button's image is copied, because the dialog program loads hidden buttons' images too.
-        FileIO.FileSystem.CopyFile(btn1Image, buildDir & "\" & IO.Path.GetFileName(btn1Image))
-        FileIO.FileSystem.CopyFile(btn2Image, buildDir & "\" & IO.Path.GetFileName(btn2Image))
-        FileIO.FileSystem.CopyFile(btn3Image, buildDir & "\" & IO.Path.GetFileName(btn3Image))
+        Try
+            FileIO.FileSystem.CopyFile(sourceDir & "\dialog.exe", buildDir & "\" & dlgTitle & ".exe")
+            ' CopyFile without overwrite throws if the target exists, so two chosen files with the
+            ' same name collide here, as does a chosen file that is gone; the build then stops.
+            FileIO.FileSystem.CopyFile(dlgIcon, buildDir & "\" & IO.Path.GetFileName(dlgIcon))
+            FileIO.FileSystem.CopyFile(dlgImage, buildDir & "\" & IO.Path.GetFileName(dlgImage))
+            ' Every button's image is copied, because the dialog program loads hidden buttons'
+            ' images too.
+            FileIO.FileSystem.CopyFile(btn1Image, buildDir & "\" & IO.Path.GetFileName(btn1Image))
+            FileIO.FileSystem.CopyFile(btn2Image, buildDir & "\" & IO.Path.GetFileName(btn2Image))
+            FileIO.FileSystem.CopyFile(btn3Image, buildDir & "\" & IO.Path.GetFileName(btn3Image))
+        Catch ex As Exception
+            buildFlag = False
+            MsgBox("Sorry, the dialog could not be built." & vbNewLine & ex.Message, MsgBoxStyle.OkOnly, "Build Error!")
+            Exit Sub
+        End Try
 
         ' Copy the build dir to the desktop 
         If FileIO.FileSystem.DirectoryExists(My.Computer.FileSystem.SpecialDirectories.Desktop & "\" & dlgTitle) Then
