@@ -61,7 +61,8 @@ Public Class FormPreview
             btn3function = LineInput(10)
             btn3Parameter = LineInput(10)
         Catch ex As Exception
-            ' A file that dialog.ini names may be gone since it was chosen. Closing unlocks the editor.
+            ' A file that dialog.ini names may be gone since it was chosen. Closing unlocks the
+            ' editor.
             MsgBox("Sorry, the preview could not be shown." & vbNewLine & ex.Message, MsgBoxStyle.OkOnly, "Preview Error!")
             Me.Close()
         Finally
