@@ -46,17 +46,17 @@ Public Class EditTests
                       editor.txtDialogTitleText.Text = "Other"
                       LoseFocus(editor.txtDialogTitleText)
                       Assert.Equal("Other", editor.Text)
-                      editor.bntPreview.PerformClick()
+                      editor.btnPreview.PerformClick()
                       Assert.Equal({dir & "other.ico", "Other", dir & "other.png"}, File.ReadAllLines("dialog.ini").Take(3))
                       Application.OpenForms.OfType(Of WindowsAppCreator.FormPreview)().Single().Close()
                       File.Move(dir & "other.png", dir & "moved.png")
-                      editor.bntPreview.PerformClick()
+                      editor.btnPreview.PerformClick()
                       Assert.StartsWith("Preview Error!: Sorry, the preview could not be shown.", Shown.Last())
                       Assert.True(editor.Enabled)
                       editor.btnBuild.PerformClick()
                       Assert.StartsWith("Build Error!: Sorry, the dialog could not be built.", Shown.Last())
                       File.Move(dir & "moved.png", dir & "other.png")
-                      editor.bntPreview.PerformClick()
+                      editor.btnPreview.PerformClick()
                       Dim preview = Application.OpenForms.OfType(Of WindowsAppCreator.FormPreview)().Single(Function(p) p.Visible)
                       Assert.Equal("Other", preview.Text)
                       preview.Close()
@@ -106,7 +106,7 @@ Public Class EditTests
                       editor.btn2.Left = 44
                       editor.btnSnapGrid.PerformClick()
                       Assert.Equal({30, 390, 30}, {editor.btn1.Left, editor.btn1.Top, editor.btn2.Left})
-                      editor.bntPreview.PerformClick()
+                      editor.btnPreview.PerformClick()
                       Assert.Equal({"30", "390"}, File.ReadAllLines("dialog.ini").Skip(8).Take(2))
                   End Sub)
     End Sub
@@ -129,7 +129,7 @@ Public Class EditTests
                       editor.Size = New Size(500, 400)
                       Raise(editor, "OnResizeEnd", EventArgs.Empty)
                       Assert.Contains("Size: 500 x 400", editor.lblStatus.Text)
-                      editor.bntPreview.PerformClick()
+                      editor.btnPreview.PerformClick()
                       Assert.Equal({"500", "400"}, File.ReadAllLines("dialog.ini").Skip(3).Take(2))
                   End Sub)
     End Sub

@@ -10,7 +10,7 @@ Public Class PreviewBuildTests
     Public Sub PreviewWritesIniAndOpensTheDialog()
         If Spawned() Then Return
         RunEditor(Sub(editor)
-                      editor.bntPreview.PerformClick()
+                      editor.btnPreview.PerformClick()
                       Assert.Equal(Ini(Application.StartupPath & "/source/", "https://www.google.com"), File.ReadAllLines("dialog.ini"))
                       Dim preview = Application.OpenForms.OfType(Of WindowsAppCreator.FormPreview)().Single()
                       Assert.Equal("New Dialog", preview.Text)
@@ -42,7 +42,7 @@ Public Class PreviewBuildTests
                       Assert.Empty(Application.OpenForms.OfType(Of WindowsAppCreator.FormPreview)())
                       editor.btnBtn1.Checked = False
                       editor.btnBtn1.PerformClick()
-                      editor.bntPreview.PerformClick()
+                      editor.btnPreview.PerformClick()
                       Assert.True(File.Exists("dialog.ini"))
                       Application.OpenForms.OfType(Of WindowsAppCreator.FormPreview)().Single().Close()
                       Dim desktop = Environment.GetEnvironmentVariable("HOME") & "/Desktop/"

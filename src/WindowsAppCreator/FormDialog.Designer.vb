@@ -72,7 +72,7 @@ Partial Class FormDialog
         Me.btnShowGrid = New System.Windows.Forms.ToolStripButton()
         Me.btnSnapGrid = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.bntPreview = New System.Windows.Forms.ToolStripButton()
+        Me.btnPreview = New System.Windows.Forms.ToolStripButton()
         Me.btnBuild = New System.Windows.Forms.ToolStripButton()
         Me.StatusStrip = New System.Windows.Forms.StatusStrip()
         Me.lblStatus = New System.Windows.Forms.ToolStripStatusLabel()
@@ -98,7 +98,7 @@ Partial Class FormDialog
         Me.MainToolStrip.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MainToolStrip.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.MainToolStrip.ImageScalingSize = New System.Drawing.Size(20, 20)
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuView, Me.mnuOptions, Me.mnuHelp, Me.ToolStripSeparator3, Me.btnDialog, Me.btnButtons, Me.ToolStripSeparator1, Me.btnShowGrid, Me.btnSnapGrid, Me.ToolStripSeparator2, Me.bntPreview, Me.btnBuild})
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile, Me.mnuView, Me.mnuOptions, Me.mnuHelp, Me.ToolStripSeparator3, Me.btnDialog, Me.btnButtons, Me.ToolStripSeparator1, Me.btnShowGrid, Me.btnSnapGrid, Me.ToolStripSeparator2, Me.btnPreview, Me.btnBuild})
         Me.MainToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.MainToolStrip.Name = "MainToolStrip"
         Me.MainToolStrip.Padding = New System.Windows.Forms.Padding(1, 0, 1, 0)
@@ -516,14 +516,14 @@ Partial Class FormDialog
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 27)
         '
-        'bntPreview
+        'btnPreview
         '
-        Me.bntPreview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.bntPreview.Image = CType(resources.GetObject("bntPreview.Image"), System.Drawing.Image)
-        Me.bntPreview.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.bntPreview.Name = "bntPreview"
-        Me.bntPreview.Size = New System.Drawing.Size(24, 24)
-        Me.bntPreview.Text = "Preview Dialog"
+        Me.btnPreview.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnPreview.Image = CType(resources.GetObject("btnPreview.Image"), System.Drawing.Image)
+        Me.btnPreview.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnPreview.Name = "btnPreview"
+        Me.btnPreview.Size = New System.Drawing.Size(24, 24)
+        Me.btnPreview.Text = "Preview Dialog"
         '
         'btnBuild
         '
@@ -691,7 +691,7 @@ Partial Class FormDialog
     Friend WithEvents lblStatus As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents mnuViewFullView As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents bntPreview As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnPreview As System.Windows.Forms.ToolStripButton
     Friend WithEvents btnBuild As System.Windows.Forms.ToolStripButton
     Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents mnuViewStatusStrip As System.Windows.Forms.ToolStripMenuItem

@@ -289,7 +289,7 @@ Public Class FormDialog
         btn3Top = btn3.Top
     End Sub
 
-    Private Sub bntPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles bntPreview.Click, mnuFilePreview.Click
+    Private Sub btnPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPreview.Click, mnuFilePreview.Click
         ' Validate inputs
         If btn1.Visible Then
             If btn1function <> "Close dialog" Then
