@@ -559,7 +559,7 @@ Partial Class FormDialog
         '
         Me.mnuButton.BackColor = System.Drawing.Color.WhiteSmoke
         Me.mnuButton.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuButtonHeader, Me.mnuButtonText, Me.mnuButtonFunction, Me.mnuButtonDelete})
-        Me.mnuButton.Name = "mnuDialog"
+        Me.mnuButton.Name = "mnuButton"
         Me.mnuButton.Size = New System.Drawing.Size(167, 92)
         '
         'mnuButtonHeader
